@@ -19,7 +19,7 @@ Public Class Form1
         Application.Run(Form1)
     End Sub
 
-    <DllImport("PACSDK.dll", EntryPoint:="_pac_get_partition_info")> Public Shared Function pac_get_partition_info(ByVal szPartName As String, ByVal szFileSys As String, ByVal szVolName As String) As Boolean
+    <DllImport("PACSDK.dll", EntryPoint:="_pac_get_partition_info", CharSet:=CharSet.Unicode)> Public Shared Function pac_get_partition_info(ByVal szPartName As String, ByVal szFileSys As String, ByVal szVolName As String) As Boolean
     End Function
 
     Public Sub New()
@@ -29,7 +29,7 @@ Public Class Form1
 
     ' Description: Regulary updates the Form
     ' Created: 11/05/2007
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim newThread As System.Threading.Thread
 
         ' Show MicroSD Info
