@@ -19,8 +19,9 @@ Public Class RelativePathDemoTests
 
     <Fact>
     Sub GetCurrDirAndGetAppPath()
+        ' getCurrDir gives the folder of the program that Mono runs: here the test host, not mono.
         Using form As New relativePathDemo.Form1()
-            Assert.Equal(Path.GetDirectoryName(Process.GetCurrentProcess().MainModule.FileName), form.getCurrDir())
+            Assert.Equal(Path.GetDirectoryName(Path.GetFullPath(Environment.GetCommandLineArgs()(0))), form.getCurrDir())
         End Using
         ' The code base is a URI here, so the folder comes back behind "file:".
         Assert.EndsWith(ProgramFolder, relativePathDemo.Form1.getAppPath())
