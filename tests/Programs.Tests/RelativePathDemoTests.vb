@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class RelativePathDemoTests
 
-    ' The folder that holds the running program: here the test run's own output folder.
+    ' The application's base folder, which PACNET.MISC.GetCurrentDirectory gives: here the test run's own output folder.
     Private Shared ReadOnly ProgramFolder As String = Path.GetDirectoryName(GetType(RelativePathDemoTests).Assembly.Location)
 
     <Fact>
