@@ -36,7 +36,7 @@ Public Class Form1
 
     Public Shared Function getAppPath() As String
         Dim longPath As String = System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase
-        Return Path.GetDirectoryName(longPath)
+        Return Path.GetDirectoryName(New Uri(longPath).LocalPath)
     End Function
 
     Private Sub btnGetCurDir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetCurDir.Click
@@ -44,7 +44,7 @@ Public Class Form1
     End Sub
 
     Private Sub btnGetAppPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetAppPath.Click
-        txtbGetAppPath.Text = PACNET.MISC.GetCurrentDirectory
+        txtbGetAppPath.Text = getAppPath()
     End Sub
 
 End Class

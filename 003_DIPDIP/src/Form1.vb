@@ -86,6 +86,9 @@ Public Class Form1
             End If
         Next
 
+        backSolidBrush.Dispose()
+        backWhiteBrush.Dispose()
+        blackPen.Dispose()
 
     End Sub
 

@@ -179,6 +179,9 @@ namespace GetRotaryID
 
 			arrowPoints = CalculateArrowPoints(CurrentRotaryID);
 			e.Graphics.FillPolygon(grayBrush, arrowPoints);
+			blackBrush.Dispose();
+			whiteBrush.Dispose();
+			grayBrush.Dispose();
 		}
 
 		private void timer1_Tick(object sender, System.EventArgs e)

@@ -38,6 +38,8 @@ Public Class Form1
         ' Check if MicroSD on side
         newThread = New System.Threading.Thread(AddressOf btn_work)
         newThread.Start()
+        ' Closing the form ends the polling, which would else call Invoke on the closed form.
+        AddHandler FormClosed, Sub() newThread.Abort()
     End Sub
 
     ' Description: Updates the Form to show current Microsd Info

@@ -17,10 +17,10 @@ Public Class Form1
 
     Private Function demo_callback_proc7() As Integer
         ' Interlocked.Increment returns the new count, and Max keeps it over c - 1. Mod &H7F
-        ' limits it to 0–126; starting from c = 0, this line writes 1 and the next writes 2.
+        ' limits it to 0–126; starting from c = 0, the callbacks write 1, 2, 3 and so on.
         PACNET.Sys.outp(&H8AAA, Math.Max(System.Threading.Interlocked.Increment(c), c - 1) Mod &H7F)
-        ' button3_Click writes &H6 to this same port.
-        PACNET.Sys.outp(&H8004, Math.Max(System.Threading.Interlocked.Increment(c), c - 1) Mod &H7F)
+        ' Keeps the frequency that button3_Click writes to this port above zero.
+        PACNET.Sys.outp(&H8004, &H6)
         Return 0
     End Function
 

@@ -1,9 +1,9 @@
 Public Class InterruptTests
 
-    ' Both ports' counts, Port8AAA and Port8004, after a wait in which callbacks may run.
-    Private Shared Function CountsAfter(milliseconds As Integer) As Integer()
+    ' The count in Port8AAA after a wait in which callbacks may run.
+    Private Shared Function CountAfter(milliseconds As Integer) As Integer
         Threading.Thread.Sleep(milliseconds)
-        Return {CInt(Device.Read("Port8AAA")), CInt(Device.Read("Port8004"))}
+        Return CInt(Device.Read("Port8AAA"))
     End Function
 
     <Fact>
@@ -15,17 +15,19 @@ Public Class InterruptTests
             click("button1")
             click("button3")
             Assert.Equal("6", Device.Read("Port8004"))
-            Dim before = CountsAfter(300), after = CountsAfter(300)
-            Assert.True(after(0) > before(0) AndAlso after(1) > before(1), "the counts rise while enabled")
+            Dim before = CountAfter(300)
+            Assert.True(CountAfter(300) > before, "the count rises while enabled")
+            ' The callbacks keep the frequency that Enable set.
+            Assert.Equal("6", Device.Read("Port8004"))
 
             click("button4")
-            before = CountsAfter(300)
-            Assert.Equal(before, CountsAfter(300))
+            before = CountAfter(300)
+            Assert.Equal(before, CountAfter(300))
 
             click("button3")
             click("button2")
-            before = CountsAfter(300)
-            Assert.Equal(before, CountsAfter(300))
+            before = CountAfter(300)
+            Assert.Equal(before, CountAfter(300))
         End Using
     End Sub
 

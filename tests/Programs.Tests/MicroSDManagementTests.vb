@@ -13,7 +13,6 @@ Public Class MicroSDManagementTests
         Return Device.Find(Of Button)(form, "buttonMount").Enabled & "/" & Device.Find(Of Button)(form, "buttonUnmount").Enabled
     End Function
 
-    ' The form is left open: its polling thread never ends and calls Invoke on it.
     <Fact>
     Sub ShowsThePartitionFollowsTheCardAndMounts()
         Device.Write("SDOnside=1", "SDMounted=Part01", "SDFileSystem=FAT32", "SDVolumeName=Storage Card")
@@ -31,6 +30,8 @@ Public Class MicroSDManagementTests
         Device.Find(Of Button)(form, "buttonUnmount").PerformClick()
         Assert.Equal("", Device.Read("SDMounted"))
         Assert.Equal("||", Shown(form))
+        ' Closing the form ends its polling thread.
+        form.Close()
     End Sub
 
 End Class
