@@ -16,9 +16,9 @@ Public Class Form1
     Private c As Integer = 0
 
     Private Function demo_callback_proc7() As Integer
-        ' Interlocked.Increment returns the new count, and Max keeps it over c - 1. Mod &H7F
-        ' limits it to 0–126; starting from c = 0, the callbacks write 1, 2, 3 and so on.
-        PACNET.Sys.outp(&H8AAA, Math.Max(System.Threading.Interlocked.Increment(c), c - 1) Mod &H7F)
+        ' Interlocked.Increment returns the new count, and Mod &H7F limits it to 0–126; starting
+        ' from c = 0, the callbacks write 1, 2, 3 and so on.
+        PACNET.Sys.outp(&H8AAA, System.Threading.Interlocked.Increment(c) Mod &H7F)
         ' Keeps the frequency that button3_Click writes to this port above zero.
         PACNET.Sys.outp(&H8004, &H6)
         Return 0
