@@ -137,13 +137,13 @@ namespace GetRotaryID
 		private double[] rotate(double[] x, double[] y, int length, int graduation)
 		{
 			double rad = 2 * Math.PI / 10 * graduation;
-			ArraySegment<double> newPoints = new ArraySegment<double>(new double[length * 2], 0, length * 2);
+			double[] newPoints = new double[length * 2];
 			for(int i = 0; i < length; i++)
 			{
-				newPoints.Array[2 * i] = x[i] * Math.Cos(rad) - y[i] * Math.Sin(rad);
-				newPoints.Array[2 * i + 1] = y[i] * Math.Cos(rad) + x[i] * Math.Sin(rad);
+				newPoints[2 * i] = x[i] * Math.Cos(rad) - y[i] * Math.Sin(rad);
+				newPoints[2 * i + 1] = y[i] * Math.Cos(rad) + x[i] * Math.Sin(rad);
 			}
-			return newPoints.Array;
+			return newPoints;
 		}
 
 		private Point[] CalculateArrowPoints(int graduation)
